@@ -341,7 +341,7 @@ Public Module CalculosGeograficos
 		beta = P - EpsilonCuadrado * MiElipsoide.a * (Cos(theta) ^ 3.0)
 
 		COORDGEO_Final.Latitud = TransformaSexagesimales(Atan(alfa / beta))
-		COORDGEO_Final.Longitud = TransformaSexagesimales(Atan(YCART / XCART))
+		COORDGEO_Final.Longitud = TransformaSexagesimales(Atan2(YCART, XCART))
 			
 		TransfCARTES_GEO = COORDGEO_Final
 		

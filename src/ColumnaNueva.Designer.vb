@@ -85,6 +85,7 @@ Partial Class ColumnaNueva
 		'
 		'button2
 		'
+		Me.button2.DialogResult = System.Windows.Forms.DialogResult.Cancel
 		Me.button2.Location = New System.Drawing.Point(159, 80)
 		Me.button2.Name = "button2"
 		Me.button2.Size = New System.Drawing.Size(75, 23)

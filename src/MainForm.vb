@@ -16,7 +16,7 @@ Public Partial Class MainForm
 	Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
 		Dim a As ConfiguracionElipsoide_Datum = New ConfiguracionElipsoide_Datum
 		Try
-			a.ShowDialog()
+			If Not a.IsDisposed Then a.ShowDialog()
 		Catch
 		End Try
 	End Sub
@@ -33,7 +33,7 @@ Public Partial Class MainForm
 	Public Sub ElipsoideDatumsZonaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		Dim a As ConfiguracionElipsoide_Datum = New ConfiguracionElipsoide_Datum
 		Try
-		    a.ShowDialog()
+		    If Not a.IsDisposed Then a.ShowDialog()
 		Catch
 		End Try
 	End Sub
@@ -166,6 +166,7 @@ Public Partial Class MainForm
 				' The same file cannot be loaded into two child windows.
 				If Not Acciones.ArchivoAbierto(NombreArchivo) Then
 					Acciones.LeeCSV (NombreArchivo, MiForm.DGV_MAIN)
+					MiForm.ColorEncabezadoColumnas()
 					' Arithmetic binds tighter than &, so the subtraction applies to the number.
 					' For example, RowCount 11 gives "Número de Filas: 10".
 					MiForm.toolStripStatusLabel1.Text = "Número de Filas: " & MiForm.DGV_MAIN.RowCount - 1

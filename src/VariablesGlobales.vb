@@ -7,7 +7,7 @@ Public Module VariablesGlobales
     ''' Single shared instances, created together the first time any member of this module is used.
     ''' </summary>
     Public FormCalculos As New Calculos
-    Public FormColumna As New FormularioColumna
+    Public FormColumna As New ColumnaNueva
     Public ColorColumnaBorrar As Color
     Public ColorColumnaGradoMinutoSegundo As Color
     Public ColorColumnaNueva As Color
