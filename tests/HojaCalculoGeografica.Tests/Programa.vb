@@ -10,24 +10,48 @@ Public Module Programa
 	Public Function Principal() As MainForm
 		If MiPrincipal Is Nothing Then
 			Dim Mostrada As New Threading.ManualResetEvent(False)
+			' El que aloja las pruebas calla las excepciones de otros hilos: se guardan para no esperar sin fin
+			Dim Fallo As Exception = Nothing
 			Dim Hilo As New Threading.Thread(Sub()
-				MiPrincipal = New MainForm()
-				AddHandler MiPrincipal.Shown, Sub() Mostrada.Set()
-				Application.Run(MiPrincipal)
+				Try
+					MiPrincipal = New MainForm()
+					AddHandler MiPrincipal.Shown, Sub() Mostrada.Set()
+					Application.Run(MiPrincipal)
+				Catch ex As Exception
+					Fallo = ex
+					MiPrincipal = Nothing
+					Mostrada.Set()
+				End Try
 			End Sub)
 			Hilo.IsBackground = True
 			Hilo.Start()
-			Mostrada.WaitOne()
+			Assert.True(Mostrada.WaitOne(30000), "No se mostró la ventana principal")
+			If Fallo IsNot Nothing Then Throw New InvalidOperationException("La ventana principal no arrancó", Fallo)
+			' Al acabar, la ventana se cierra en su hilo antes de que se finalicen sus fuentes: libgdiplus
+			' falla a veces (doble free) si el finalizador las libera mientras la ventana sigue viva.
+			AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+				MiPrincipal.BeginInvoke(Sub()
+					MiPrincipal.CerrarVentanasToolStripMenuItemClick(Nothing, EventArgs.Empty)
+					MiPrincipal.Close()
+				End Sub)
+				Hilo.Join(10000)
+			End Sub
 		End If
 		Return MiPrincipal
 	End Function
 
 	Public Sub EnPrograma(ByVal Accion As Action)
-		Principal().Invoke(Accion)
+		EnPrograma(Function()
+			Accion()
+			Return True
+		End Function)
 	End Sub
 
+	' Como Invoke, pero falla en lugar de esperar sin fin si la ventana ya no responde
 	Public Function EnPrograma(Of T)(ByVal Funcion As Func(Of T)) As T
-		Return CType(Principal().Invoke(Funcion), T)
+		Dim Resultado As IAsyncResult = Principal().BeginInvoke(Funcion)
+		Assert.True(Resultado.AsyncWaitHandle.WaitOne(30000), "La ventana principal no responde")
+		Return CType(Principal().EndInvoke(Resultado), T)
 	End Function
 
 	''' <summary>
