@@ -202,6 +202,8 @@ Partial Class Tabla
     Me.toolStripTextBox1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
     Me.toolStripTextBox1.Name = "toolStripTextBox1"
     Me.toolStripTextBox1.Size = New System.Drawing.Size(100, 25)
+    ' Mono da al TextBox el ancho de su texto; el ancho mínimo le deja el diseñado
+    Me.toolStripTextBox1.TextBox.MinimumSize = Me.toolStripTextBox1.Size
     Me.toolStripTextBox1.Text = "F1:C1"
     AddHandler Me.toolStripTextBox1.KeyPress, AddressOf Me.MOVER_CELDA_SELECCION
     '
@@ -210,6 +212,7 @@ Partial Class Tabla
     Me.toolStripTextBox2.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
     Me.toolStripTextBox2.Name = "toolStripTextBox2"
     Me.toolStripTextBox2.Size = New System.Drawing.Size(200, 25)
+    Me.toolStripTextBox2.TextBox.MinimumSize = Me.toolStripTextBox2.Size
     AddHandler Me.toolStripTextBox2.KeyPress, AddressOf Me.MODIFICAR_VALOR_DGV
     '
     'Tabla

@@ -149,6 +149,8 @@ Public Class PruebasTabla
 	<Fact>
 	Public Sub LaCajaDeDireccionSoloLlevaACeldasDeLaTablaYLaDeValorEscribeEnLaActual()
 		Dim MiTabla As Tabla = AbreTabla(Puntos)
+		' Las dos cajas tienen el ancho diseñado (Mono les daba el de su texto)
+		Assert.Equal({100, 200}, EnPrograma(Function() {MiTabla.toolStripTextBox1.TextBox.Width, MiTabla.toolStripTextBox2.TextBox.Width}))
 		For Each Direccion As String In {"F2:C1", "F99:C1", "F3:C1", "F1:C9"}
 			EnPrograma(Sub()
 				MiTabla.toolStripTextBox1.Text = Direccion
