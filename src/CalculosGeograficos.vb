@@ -27,16 +27,18 @@ Public Module CalculosGeograficos
 #Region "Coordenadas"
 	
 	'FUNCION QUE REGRESA EL GRADO
-	Public Function Grado(ByVal MiValor As Double) As Double
+	Public Function Grado(ByVal MiValor As Double) As String
 		' Truncate goes toward zero, so -12.5 gives -12. The sign of an angle is carried by the
-		' degree part only.
+		' degree part only, so -0.5 gives "-0" (a Double would print the -0 as "0").
 		Grado = Truncate(MiValor)
+		If MiValor < 0 And Truncate(MiValor) = 0 Then Grado = "-0"
 	End Function
 	
 	'FUNCION QUE REGRESA EL MINUTO
 	Public Function Minuto(ByVal MiValor As Double) As Double
-		' The minute part is always non-negative: 12.5 and -12.5 both give 30.
-		Minuto = Abs( Truncate((MiValor - Truncate(MiValor))*60) )
+		' The minute part is always non-negative: 12.5 and -12.5 both give 30. The minutes are rounded
+		' to 10 decimals before truncating, so 30.2 (30.19999... in binary) gives 12 and not 11.
+		Minuto = Abs( Truncate(Round((MiValor - Truncate(MiValor))*60, 10)) )
 	End Function
 	
 	'FUNCION QUE REGRESA EL SEGUNDO
@@ -45,7 +47,7 @@ Public Module CalculosGeograficos
 		' gives minutes 30.75 and seconds 45.
 		Dim Miaux as Double
 		Miaux = MiValor - Truncate(MiValor)
-		Miaux = (Miaux * 60) - Truncate(Miaux * 60)
+		Miaux = Round(Miaux * 60, 10) - Truncate(Round(Miaux * 60, 10))
 		Segundo = Abs(Miaux * 60)
 	End Function
 
@@ -496,7 +498,8 @@ Public Module CalculosGeograficos
 	
 	'DEVUELVE EL VALOR DE LA COORDENDA EN GRADOS SEXAGESIMALES EN FUNCION DEL VALOR DE COORDENADA EN METROS O EN FUNCION DEL ÁNGULO EN GRADOS DECIMALES
 	Function TransformaCoordNoFormato_GeoFormato(ByVal MiCoordGeo As Double) As String
-	
+		' Se redondea a los decimales de segundo que se muestran, para que 59.9999 segundos no salgan como 60.000
+		MiCoordGeo = Round(MiCoordGeo * 3600, VariablesGlobales.NumDecimales) / 3600
 		TransformaCoordNoFormato_GeoFormato = Grado(MiCoordGeo) & " " & Minuto(MiCoordGeo) & " " & Format(Segundo(MiCoordGeo), Acciones.FormatoDecimales(VariablesGlobales.NumDecimales))
 	
 	End Function

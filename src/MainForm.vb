@@ -26,7 +26,9 @@ Public Partial Class MainForm
 		Dim MiForm As New Tabla
 		MiForm.MdiParent = Me
 		BotonAbrirCSV(MiForm)
-		' Runs even when nothing was opened, because BotonAbrirCSV swallows every error.
+		' La tabla que no se mostró (cancelada, ya abierta o fallida) no se queda oculta en la ventana
+		If Not MiForm.Visible Then MiForm.Dispose()
+		' Runs even when nothing was opened, because BotonAbrirCSV catches every error.
 		Acciones.HabilitaInhabilitaBotones(Me)
 	End Sub
 	
@@ -42,6 +44,7 @@ Public Partial Class MainForm
 		Dim MiForm As New Tabla
 		MiForm.MdiParent = Me
 		BotonAbrirCSV(MiForm)
+		If Not MiForm.Visible Then MiForm.Dispose()
 		Acciones.HabilitaInhabilitaBotones(Me)
 	End Sub
 	
@@ -173,8 +176,8 @@ Public Partial Class MainForm
 					MiForm.toolStripStatusLabel2.Text = "Número de Columnas: " & MiForm.DGV_MAIN.Columns.Count
 					MiForm.Text = OpenFileDialog1.FileName
 					' Reading cell (0, 0) needs at least one row and one column. On an empty grid
-					' this throws, the empty Catch ends the method, and the table is neither shown
-					' nor counted.
+					' this throws, the Catch shows a message and ends the method, and the table is
+					' neither shown nor counted.
 					MiForm.toolStripTextBox2.Text = MiForm.DGV_MAIN(0, 0).Value
 					MiForm.toolStripTextBox2.BackColor = MiForm.DGV_MAIN(0, 0).Style.BackColor
 					MiForm.DGV_MAIN.CurrentCell = MiForm.DGV_MAIN.Rows(0).Cells(0)
@@ -188,7 +191,7 @@ Public Partial Class MainForm
 				End If
 			End If
 		Catch
-			
+			MsgBox("No se pudo abrir el archivo",,"Hoja de Cálculo Geográfica")
 		End Try
 	End Sub
 	

@@ -102,9 +102,10 @@ Public Partial Class Tabla
         'COMPROBAR SI LOS NUMEROS SON CORRESPONDIENTES
         STR_var = Strings.Right(Me.toolStripTextBox1.Text, Me.toolStripTextBox1.Text.Length - 1)
         ' The address has the form "F<row>:C<column>", 1-based. For "F12:C3", STR_var is "12:C3",
-        ' the row is "12", and the column is the 1 character after ":C", which is "3".
-        int_fila = CInt(Strings.Left(STR_var, InStr(STR_var, ":") - 1))
-        int_columna = CInt(Strings.Right(STR_var, STR_var.Length - InStr(STR_var, ":C") - 1))
+        ' the row is "12", and the column is the text after ":C", which is "3". Text that is not a
+        ' whole number leaves 0, which no cell has, so the address is rejected.
+        Integer.TryParse(Strings.Left(STR_var, InStr(STR_var, ":") - 1), int_fila)
+        Integer.TryParse(Strings.Right(STR_var, STR_var.Length - InStr(STR_var, ":C") - 1), int_columna)
 
         'CON LOS DATOS DE FILAS Y COLUMNAS HAY QUE SELECCIONAR LA CELDA
         ' SI ESTA DENTRO DE LO CORRESPONDIENTE
@@ -138,10 +139,12 @@ Public Partial Class Tabla
     Dim CeldaActual As String
 
     If (Strings.Asc(e.KeyChar) = 13) Then
-      'DETERMINA EL ESTADO DE LA CELDA
-      STR_var = Strings.Right(Me.toolStripTextBox1.Text, Me.toolStripTextBox1.Text.Length - 1)
-      int_fila = CInt(Strings.Left(STR_var, InStr(STR_var, ":") - 1))
-      int_columna = CInt(Strings.Right(STR_var, STR_var.Length - InStr(STR_var, ":C") - 1))
+      'DETERMINA EL ESTADO DE LA CELDA, SI LA DIRECCION TIENE SU FORMATO; EL VALOR VA A LA CELDA ACTUAL
+      If (Strings.Left(Me.toolStripTextBox1.Text, 1) = "F") And Not (InStr(Me.toolStripTextBox1.Text, ":C") = 0) Then
+        STR_var = Strings.Right(Me.toolStripTextBox1.Text, Me.toolStripTextBox1.Text.Length - 1)
+        Integer.TryParse(Strings.Left(STR_var, InStr(STR_var, ":") - 1), int_fila)
+        Integer.TryParse(Strings.Right(STR_var, STR_var.Length - InStr(STR_var, ":C") - 1), int_columna)
+      End If
 
       ' VERIFICACION DE ESTADO DE DATO, FORMATO CORRESPONDIENTE AL DEL CAMPO
       If CalculosGeograficos.EsFormatoGMS(Me.toolStripTextBox2.Text) Then

@@ -27,7 +27,7 @@ Public Class PruebasTabla
 		Dim Mensaje As String = Nothing
 		ConDialogos(AddressOf AbrirCSV, Sub(d) EligeArchivo(d, Ruta), Sub(d) Mensaje = Cierra(d))
 		Assert.Equal("Hoja de Cálculo Geográfica", Mensaje)
-		ConDialogos(AddressOf AbrirCSV, Sub(d) EligeArchivo(d, ArchivoTemporal("")))
+		ConDialogos(AddressOf AbrirCSV, Sub(d) EligeArchivo(d, ArchivoTemporal("")), Sub(d) d.Close())
 		Assert.Equal(1, TablasVisibles())
 	End Sub
 
@@ -120,15 +120,16 @@ Public Class PruebasTabla
 
 	<Fact>
 	Public Sub FormatoColumnaPasaDeDecimalAGradoMinutoSegundoYVuelve()
-		Dim MiTabla As Tabla = AbreTabla("Nombre,Lat" & vbLf & "P1,40.5" & vbLf & "P2,abc" & vbLf & "P3," & vbLf)
+		Dim MiTabla As Tabla = AbreTabla("Nombre,Lat" & vbLf & "P1,40.5" & vbLf & "P2,abc" & vbLf & "P3," & vbLf & "P4,30.2" & vbLf & "P5,-0.5" & vbLf & "P6,40.19999999" & vbLf)
 		Dim Dgv As DataGridView = MiTabla.DGV_MAIN
 		FormatoColumna(MiTabla, 1)
-		Assert.Equal({"40 30 0.000", "ER: FORM", ""}, {Dgv(1, 0).Value, Dgv(1, 1).Value, Dgv(1, 2).Value})
+		Assert.Equal({"40 30 0.000", "ER: FORM", "", "30 12 0.000", "-0 30 0.000", "40 12 0.000"},
+			{Dgv(1, 0).Value, Dgv(1, 1).Value, Dgv(1, 2).Value, Dgv(1, 3).Value, Dgv(1, 4).Value, Dgv(1, 5).Value})
 		Assert.Equal(VariablesGlobales.ColorColumnaGradoMinutoSegundo, Dgv(1, 0).Style.BackColor)
 		Assert.Equal(VariablesGlobales.ColorColumnaGradoMinutoSegundo, Dgv(1, Dgv.NewRowIndex).Style.BackColor)
 
 		FormatoColumna(MiTabla, 1)
-		Assert.Equal(40.5, Dgv(1, 0).Value)
+		Assert.Equal({40.5, -0.5}, {Dgv(1, 0).Value, Dgv(1, 4).Value})
 		Assert.True(Dgv(1, 0).Style.BackColor.IsEmpty)
 		Escribe(MiTabla, 1, 0, "12.5")
 		Assert.Equal("12.5", Dgv(1, 0).Value)
@@ -151,17 +152,21 @@ Public Class PruebasTabla
 		Dim MiTabla As Tabla = AbreTabla(Puntos)
 		' Las dos cajas tienen el ancho diseñado (Mono les daba el de su texto)
 		Assert.Equal({100, 200}, EnPrograma(Function() {MiTabla.toolStripTextBox1.TextBox.Width, MiTabla.toolStripTextBox2.TextBox.Width}))
-		For Each Direccion As String In {"F2:C1", "F99:C1", "F3:C1", "F1:C9"}
+		For Each Direccion As String In {"F2:C1", "F99:C1", "F3:C1", "F1:C9", "Fa:Cb"}
 			EnPrograma(Sub()
 				MiTabla.toolStripTextBox1.Text = Direccion
 				MiTabla.MOVER_CELDA_SELECCION(Nothing, Enter)
 			End Sub)
 			Assert.Equal("F2:C1", MiTabla.toolStripTextBox1.Text)
 		Next
-		EnPrograma(Sub()
-			MiTabla.toolStripTextBox2.Text = "P9"
-			MiTabla.MODIFICAR_VALOR_DGV(Nothing, Enter)
-		End Sub)
-		Assert.Equal("P9", MiTabla.DGV_MAIN(0, 1).Value)
+		' También con la dirección vacía o mal escrita
+		For Each Direccion As String In {"F2:C1", "", "Fa:Cb"}
+			EnPrograma(Sub()
+				MiTabla.toolStripTextBox1.Text = Direccion
+				MiTabla.toolStripTextBox2.Text = "P9" & Direccion
+				MiTabla.MODIFICAR_VALOR_DGV(Nothing, Enter)
+			End Sub)
+			Assert.Equal("P9" & Direccion, MiTabla.DGV_MAIN(0, 1).Value)
+		Next
 	End Sub
 End Class
