@@ -16,7 +16,7 @@ Public Partial Class Calculos
 	''' </summary>
 	Public Sub Button1Click(sender As Object, e As EventArgs)
 		Dim Ddatum,DdatumDest as DatumObj
-		Dim Dezlipsoide,DelipsoideDest as ElipsoideObj
+		Dim Delipsoide,DelipsoideDest as ElipsoideObj
 		Dim Dzona,DzonaDest as ZonaObj
 		Dim miTabla as New Tabla			' Objeto Tabla del formulario activo en la ventana del documento
 		miTabla=MiTablaActiva
@@ -24,7 +24,7 @@ Public Partial Class Calculos
 		' The source ellipsoid comes from label11's text, not from a combo. Only
 		' ComboBox4SelectedIndexChanged sets that label, so if no datum was ever selected it still
 		' holds "...".
-		Dezlipsoide=DatosElipsoide(label11.Text)
+		Delipsoide=DatosElipsoide(label11.Text)
 		Ddatum=DatosDatum(comboBox4.Text)
 		' The zone is read even when the source is geographic and comboBox9 is hidden. Only the
 		' projected-source branches use it.
@@ -57,12 +57,12 @@ Public Partial Class Calculos
 				If isnumeric(miTabla.DGV_MAIN.Item(comboBox1.SelectedItem,fila).Value) and _
 					Isnumeric(miTabla.DGV_MAIN.Item(comboBox2.SelectedItem,fila).Value) Then
 					' Siempre hay que usar la zona de orig
-					GeoTransf=CalculosGeograficos.TransfUTM_GEO(miTabla.DGV_MAIN.Item(comboBox1.SelectedItem,fila).Value,miTabla.DGV_MAIN.Item(comboBox2.SelectedItem,fila).Value,Dezlipsoide,Dzona)
+					GeoTransf=CalculosGeograficos.TransfUTM_GEO(miTabla.DGV_MAIN.Item(comboBox1.SelectedItem,fila).Value,miTabla.DGV_MAIN.Item(comboBox2.SelectedItem,fila).Value,Delipsoide,Dzona)
 					' The datum shift works on cartesian coordinates. Each row therefore goes UTM
 					' to geographic on the source ellipsoid and zone, then to cartesian, then
 					' shifted to the destination datum, then back to geographic on the destination
 					' ellipsoid.
-					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(GeoTransf.Longitud,GeoTransf.Latitud,Dezlipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
+					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(GeoTransf.Longitud,GeoTransf.Latitud,Delipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
 					CartesianasDest=CalculosGeograficos.TransfDATUM(Cartesianas,Ddatum,DdatumDest)										' Pasamos las coordenadas de un Datum a otro
 					GeoFinal=CalculosGeograficos.TransfCARTES_GEO(CartesianasDest.X_CART,CartesianasDest.Y_CART,CartesianasDest.Z_CART,DelipsoideDest)	' Convertimos coordenadas cartesianas en Geograficas
 					' Convertimos las coordenadas geográficas en UTM para volcarlas a la tabla
@@ -84,8 +84,8 @@ Public Partial Class Calculos
 				If isnumeric(miTabla.DGV_MAIN.Item(comboBox1.SelectedItem,fila).Value) and _
 					Isnumeric(miTabla.DGV_MAIN.Item(comboBox2.SelectedItem,fila).Value) Then
 					' Siempre hay que usar la zona de orig
-					GeoTransf=CalculosGeograficos.TransfUTM_GEO(miTabla.DGV_MAIN.Item(comboBox1.SelectedItem,fila).Value,miTabla.DGV_MAIN.Item(comboBox2.SelectedItem,fila).Value,Dezlipsoide,Dzona)
-					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(GeoTransf.Longitud,GeoTransf.Latitud,Dezlipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
+					GeoTransf=CalculosGeograficos.TransfUTM_GEO(miTabla.DGV_MAIN.Item(comboBox1.SelectedItem,fila).Value,miTabla.DGV_MAIN.Item(comboBox2.SelectedItem,fila).Value,Delipsoide,Dzona)
+					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(GeoTransf.Longitud,GeoTransf.Latitud,Delipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
 					CartesianasDest=CalculosGeograficos.TransfDATUM(Cartesianas,Ddatum,DdatumDest)										' Pasamos las coordenadas de un Datum a otro
 					GeoFinal=CalculosGeograficos.TransfCARTES_GEO(CartesianasDest.X_CART,CartesianasDest.Y_CART,CartesianasDest.Z_CART,DelipsoideDest)	' Convertimos coordenadas cartesianas en Geograficas
 					' Serán columnas geográficas
@@ -136,7 +136,7 @@ Public Partial Class Calculos
 					' The X column is passed as longitude and the Y column as latitude, matching
 					' the argument order used after TransfUTM_GEO. The sheet columns must follow
 					' that order.
-					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(L,L2,Dezlipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
+					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(L,L2,Delipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
 					CartesianasDest=CalculosGeograficos.TransfDATUM(Cartesianas,Ddatum,DdatumDest)										' Pasamos las coordenadas de un Datum a otro
 					GeoFinal=CalculosGeograficos.TransfCARTES_GEO(CartesianasDest.X_CART,CartesianasDest.Y_CART,CartesianasDest.Z_CART,DelipsoideDest)	' Convertimos coordenadas cartesianas en Geograficas
 					' Convertimos las coordenadas geográficas en UTM para volcarlas a la tabla
@@ -168,7 +168,7 @@ Public Partial Class Calculos
 						l2=miTabla.DGV_MAIN.Item(comboBox2.SelectedItem,fila).Value		
 					End If
 
-					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(L,L2,Dezlipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
+					Cartesianas=CalculosGeograficos.TransfGEO_CARTES(L,L2,Delipsoide)		' Convertimos las coordenadas Geogáficas en Cartesianas
 					CartesianasDest=CalculosGeograficos.TransfDATUM(Cartesianas,Ddatum,DdatumDest)										' Pasamos las coordenadas de un Datum a otro
 					GeoFinal=CalculosGeograficos.TransfCARTES_GEO(CartesianasDest.X_CART,CartesianasDest.Y_CART,CartesianasDest.Z_CART,DelipsoideDest)	' Convertimos coordenadas cartesianas en Geograficas
 					' Serán columnas geográficas

@@ -85,11 +85,11 @@ Public Module CalculosGeograficos
 		Dim M as Double
 		Dim ni2 as Double
 		Dim PP_b2 as Double
-		Dim GEO_MIColog As VariablesGlobales.Coordenada_GEO
+		Dim coord_GEO As VariablesGlobales.Coordenada_GEO
 		Dim EpsilonCuadrado_prima As Double
 		Dim alfa As Double
 		
-		GEO_MIColog = Nothing
+		coord_GEO = Nothing
 			
 		meridianoOrigenRAD = TransformaRadianes(MiZona.OrigenLatitud)
 		MCrad = TransformaRadianes(MiZona.MC)
@@ -156,16 +156,16 @@ Public Module CalculosGeograficos
 		PP_b2 = ((XUTM - MiZona.FalsoEste) / (MiZona.FactorEscala * N))
 		
 		' Footpoint latitude minus the series correction, converted back to degrees.
-		GEO_MIColog.Latitud = TransformaSexagesimales(LatitudIni - N * Tan(LatitudIni) / M * _
+		coord_GEO.Latitud = TransformaSexagesimales(LatitudIni - N * Tan(LatitudIni) / M * _
 			((PP_b2 ^ 2.0) / 2 - _
 			(5 + 3 * t2 + 10 * ni2 - 4 * (ni2 ^ 2.0) - 9 * EpsilonCuadrado_prima) * PP_b2 ^ 4.0 / 24 + _
 			(61 + 90 * t2 + 298 * ni2 + 45 * (t2 ^ 2.0) - 252 * EpsilonCuadrado_prima - 3 * (ni2 ^ 2.0)) * PP_b2 ^ 6.0 / 720))
 		' Central meridian plus the longitude series divided by cos of the footpoint latitude.
-		GEO_MIColog.Longitud = TransformaSexagesimales(MCrad + (PP_b2 - (1 + 2 * t2 + ni2) * PP_b2 ^ 3.0 / 6 + _
+		coord_GEO.Longitud = TransformaSexagesimales(MCrad + (PP_b2 - (1 + 2 * t2 + ni2) * PP_b2 ^ 3.0 / 6 + _
 			(5 - 2 * ni2 + 28 * t2 - 3 * (ni2 ^ 2.0) + 8 * EpsilonCuadrado_prima + 24 * (t2 ^ 2.0)) * PP_b2 ^ 5.0 / 120) / _
 			Cos(LatitudIni))
 		
-		TransfUTM_GEO = GEO_MIColog
+		TransfUTM_GEO = coord_GEO
 	End Function
 	
 	''' <summary>
@@ -189,8 +189,8 @@ Public Module CalculosGeograficos
 		Dim pp8 as Double
 		Dim pp9 as Double
 		Dim p_alfa as Double
-		Dim pp_b2 As Double
-		Dim m_b2 As Double
+		Dim t2 As Double
+		Dim ni2 As Double
 		Dim N As Double
 		Dim coord_UTM As VariablesGlobales.Coordenada_UTM
 		Dim C1 As Double
@@ -223,11 +223,11 @@ Public Module CalculosGeograficos
 		p_alfa = (TransformaRadianes(XGEO) - MCrad) * Cos(TransformaRadianes(YGEO))
 		
 		'Valores expresion intermedia
-		pp_b2 = (Tan(TransformaRadianes(YGEO)) ^ 2.0)
+		t2 = (Tan(TransformaRadianes(YGEO)) ^ 2.0)
 		N = MiElipsoide.a / (1 - EpsilonCuadrado * (Sin(TransformaRadianes(YGEO)) ^ 2.0)) ^ 0.5
 		' This is e'² cos²φ, because e² / (1 - e²) = e'². The easting is k0·N times the p_alfa
 		' series, plus the false easting.
-		m_b2 = EpsilonCuadrado * (Cos(TransformaRadianes(YGEO)) ^ 2.0) / (1 - EpsilonCuadrado)
+		ni2 = EpsilonCuadrado * (Cos(TransformaRadianes(YGEO)) ^ 2.0) / (1 - EpsilonCuadrado)
 		
 		'C1 = Arco hasta la LATITUD
 		C1 = MiElipsoide.a * ((1 - pp1 - pp2 - pp3) * TransformaRadianes(YGEO) - _
@@ -243,15 +243,15 @@ Public Module CalculosGeograficos
 		
 		'Expresiones intermedias
 		coord_UTM.X_UTM = MiZona.FalsoEste + (MiZona.FactorEscala * N * (p_alfa + _
-		                        (1 - pp_b2 + m_b2) * (p_alfa ^ 3.0) / 6 + _
-		                        (5 - 18 * pp_b2 + (pp_b2 ^ 2.0) + 72 * m_b2 - 58 * EpsilonCuadrado_prima) * _
+		                        (1 - t2 + ni2) * (p_alfa ^ 3.0) / 6 + _
+		                        (5 - 18 * t2 + (t2 ^ 2.0) + 72 * ni2 - 58 * EpsilonCuadrado_prima) * _
 		                        (p_alfa ^ 5.0) / 120))
 		' The arc is measured from the origin latitude (C1 - C2). The false northing therefore
 		' sits at OrigenLatitud, not always at the equator.
 		coord_UTM.Y_UTM = MiZona.FalsoNorte + (MiZona.FactorEscala * ((C1 - C2) + N * _
 		                        Tan(TransformaRadianes(YGEO)) * ((p_alfa ^ 2.0) / 2 + _
-		                        (5 - pp_b2 + 9 * m_b2 + 4 * (m_b2 ^ 2.0)) * (p_alfa ^ 4.0) / 24 + _
-		                        (61 - 58 * pp_b2 + (pp_b2 ^ 2.0) + 600 * m_b2 - 330 * EpsilonCuadrado_prima) * _
+		                        (5 - t2 + 9 * ni2 + 4 * (ni2 ^ 2.0)) * (p_alfa ^ 4.0) / 24 + _
+		                        (61 - 58 * t2 + (t2 ^ 2.0) + 600 * ni2 - 330 * EpsilonCuadrado_prima) * _
 		                        (p_alfa ^ 6.0) / 720)))
 		
 		TransfGEO_UTM = coord_UTM
