@@ -18,7 +18,7 @@ Public Partial Class Calculos
 		Dim Ddatum,DdatumDest as DatumObj
 		Dim Delipsoide,DelipsoideDest as ElipsoideObj
 		Dim Dzona,DzonaDest as ZonaObj
-		Dim miTabla as New Tabla			' Objeto Tabla del formulario activo en la ventana del documento
+		Dim miTabla as Tabla			' Objeto Tabla del formulario activo en la ventana del documento
 		miTabla=MiTablaActiva
 
 		' The source ellipsoid comes from label11's text, not from a combo. Only
@@ -36,7 +36,6 @@ Public Partial Class Calculos
 
 		Dim Cartesianas As VariablesGlobales.Coordenada_CART			' Coordenas Cartesianas del datum origen
 		Dim CartesianasDest As VariablesGlobales.Coordenada_CART      ' Coordenas Cartesianas del datum destino
-		Dim Geograficas As VariablesGlobales.Coordenada_GEO			' Coordenadas Geográficas del datum origen
 		Dim UTM As VariablesGlobales.Coordenada_UTM					' COordenadas UTM del datum destino
 		Dim GeoTransf as VariablesGlobales.Coordenada_GEO
 		Dim GeoFinal As VariablesGlobales.Coordenada_GEO				' Coordenadas Geográficas del datum destino

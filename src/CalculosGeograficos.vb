@@ -270,7 +270,6 @@ Public Module CalculosGeograficos
 		Dim latitud As Double 
 		Dim longitud As Double 
 		Dim EpsilonCuadrado As Double 
-		Dim EpsilonCuadradoPrima As Double 
 		Dim N As Double 
 		Dim coordcart As VariablesGlobales.Coordenada_CART
 		
@@ -279,7 +278,6 @@ Public Module CalculosGeograficos
 		latitud = TransformaRadianes(YGEO)
 		longitud = TransformaRadianes(XGEO)
 		EpsilonCuadrado = 2 * (1 / MiElipsoide.f_inv) - (1 / MiElipsoide.f_inv) ^ 2.0
-		EpsilonCuadradoPrima = EpsilonCuadrado / (1 - (1 / MiElipsoide.f_inv)) ^ 2.0
 		
 		N = MiElipsoide.a / (1 - EpsilonCuadrado * (Sin(latitud) * Sin(latitud))) ^ 0.5
 		
@@ -386,8 +384,8 @@ Public Module CalculosGeograficos
 		Dim GMS_Segundo As String
 		Dim TextoMiAnguloFormato As String
 		
-		GMS_Grado = Trim(MiAnguloFormato.ToString().Substring(0, InStr(1,MiAnguloFormato, " ")))
-		TextoMiAnguloFormato = Trim(Right(MiAnguloFormato.ToString(),MiAnguloFormato.ToString().Length() - GMS_Grado.Length()))
+		GMS_Grado = Trim(MiAnguloFormato.Substring(0, InStr(1,MiAnguloFormato, " ")))
+		TextoMiAnguloFormato = Trim(Right(MiAnguloFormato,MiAnguloFormato.Length() - GMS_Grado.Length()))
 		GMS_Minuto = Trim(Left(TextoMiAnguloFormato,InStr(1,TextoMiAnguloFormato, " ")))
 		GMS_Segundo = Trim(Right(TextoMiAnguloFormato,TextoMiAnguloFormato.Length() - InStr(1,TextoMiAnguloFormato, " ")))
 		
@@ -400,8 +398,6 @@ Public Module CalculosGeograficos
 		
 		If GMS_Grado < 0 Then
 			miangulo = (-1) * miangulo
-		Else
-			miangulo = miangulo
 		End If
 		
 		ReduceAnguloConFormato = Grado(miangulo) & " " & Minuto(miangulo) & " " & Segundo(miangulo)
@@ -423,8 +419,8 @@ Public Module CalculosGeograficos
 		
 		Try
 		
-			MiGMS_Grado_Text = Trim(MiAnguloFormato.ToString().Substring(0, InStr(1,MiAnguloFormato, " ")))
-			StrGradoSexagesimales = Trim(Right(MiAnguloFormato.ToString(),MiAnguloFormato.ToString().Length() - MiGMS_Grado_Text.Length()))
+			MiGMS_Grado_Text = Trim(MiAnguloFormato.Substring(0, InStr(1,MiAnguloFormato, " ")))
+			StrGradoSexagesimales = Trim(Right(MiAnguloFormato,MiAnguloFormato.Length() - MiGMS_Grado_Text.Length()))
 			MiGMS_Minuto_Text = Trim(Left(StrGradoSexagesimales,InStr(1,StrGradoSexagesimales, " ")))
 			MiGMS_Segundo_Text = Trim(Right(StrGradoSexagesimales,StrGradoSexagesimales.Length() - InStr(1, StrGradoSexagesimales, " ")))
 		
@@ -481,8 +477,8 @@ Public Module CalculosGeograficos
 		
 		Dim miCoordGeoRetorno As Double
 		
-		MiGMS_Grado = Trim(MiCoordGeo.ToString().Substring(0, InStr(1,MiCoordGeo, " ")))
-		Dim StrGradoSexagesimales As String = Trim(Right(MiCoordGeo.ToString(),MiCoordGeo.Length() - MiGMS_Grado.Length()))
+		MiGMS_Grado = Trim(MiCoordGeo.Substring(0, InStr(1,MiCoordGeo, " ")))
+		Dim StrGradoSexagesimales As String = Trim(Right(MiCoordGeo,MiCoordGeo.Length() - MiGMS_Grado.Length()))
 		MiGMS_Minuto = Trim(Left(StrGradoSexagesimales,InStr(1,StrGradoSexagesimales, " ")))
 		MiGMS_Segundo = Trim(Right(StrGradoSexagesimales,StrGradoSexagesimales.Length() - InStr(1,StrGradoSexagesimales, " ")))
 		

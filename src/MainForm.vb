@@ -49,38 +49,38 @@ Public Partial Class MainForm
 	End Sub
 	
 	Public Sub ToolStripButton3Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonInsertarColumna(MiForm)
 	End Sub
 	
 	Public Sub AgregarColumnaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)		
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonInsertarColumna(MiForm)
 	End Sub
 	
 	Public Sub InsertarColumnaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)		
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonInsertarColumna(MiForm)
 	End Sub
 	
 	Public Sub ToolStripButton4Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonInsertarFila(MiForm)
 	End Sub
 	
 	Public Sub AgregarFilaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)		
-				Dim MiForm As New Tabla
+				Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonInsertarFila(MiForm)
 	End Sub
 	
 	Public Sub InsertarFilaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)		
 			
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonInsertarFila(MiForm)
 	End Sub
@@ -91,37 +91,37 @@ Public Partial Class MainForm
 	End Sub
 	
 	Public Sub BorrarColumnaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)		
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonBorrarColumna(MiForm)
 	End Sub
 	
 	Public Sub BorrarColumnaToolStripMenuItem1Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-			Dim MiForm As New Tabla
+			Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonBorrarColumna(MiForm)
 	End Sub
 	
 	Public Sub ToolStripButton5Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonBorrarColumna(MiForm)
 	End Sub
 	
 	Public Sub ToolStripButton6Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonBorrarFilas(MiForm)
 	End Sub
 	
 	Public Sub BorrarFilaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)		
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonBorrarFilas(MiForm)
 	End Sub
 	
 	Public Sub BorrarFilaToolStripMenuItem1Click(ByVal sender As System.Object, ByVal e As System.EventArgs)		
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonBorrarFilas(MiForm)
 	End Sub
@@ -131,31 +131,23 @@ Public Partial Class MainForm
 	
 	Public Sub ToolStripButton2Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 	
-		Dim MiForm As New Tabla
-		MiForm = Acciones.TablaVisible(Me)
-		
-		
 		BotonGuardarCSV()
 	End Sub
 	
 	Public Sub GuardarCSVToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim MiForm As New Tabla
-		
-		MiForm = Acciones.TablaVisible(Me)
-		
 		BotonGuardarCSV()
 	End Sub
 	
 	Public Sub ToolStripButton8Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonVentanaCalculos(MiForm)
 	End Sub
 	
 	Public Sub TransformaciónCoordenadasToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		
-		Dim MiForm As New Tabla
+		Dim MiForm As Tabla
 		MiForm = Acciones.TablaVisible(Me)
 		Acciones.BotonVentanaCalculos(MiForm)
 	End Sub
@@ -203,7 +195,7 @@ Public Partial Class MainForm
 		' The table is looked up only after the dialog closes, so the table visible at that moment
 		' receives the data.
 		If Not archivo = ""
-			Dim MiForm As New Tabla
+			Dim MiForm As Tabla
 			MiForm = Acciones.TablaVisible(Me)
 		
 			Acciones.GuardarCSV(archivo,MiForm)
@@ -232,7 +224,7 @@ Public Partial Class MainForm
 		For Each Form2 In Me.MdiChildren
 			Form2.Close()
 		Next Form2
-		Dim Form1 As New Form
+		Dim Form1 As Form
 		' The cast below requires the first open form to be a MainForm.
 		Form1 = Application.OpenForms.Item(0)
 		' The count is reset only after every child has been closed, and then the buttons are

@@ -189,7 +189,7 @@ Public Partial Class Tabla
   End Sub
 
   Public Sub CERRAR_TABLA(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
-    Dim Form_Main As New Form
+    Dim Form_Main As Form
     ' The first open form is taken to be the main window.
     Form_Main = Application.OpenForms.Item(0)
     ' The counter is decremented before HabilitaInhabilitaBotones runs, so it sees the count
