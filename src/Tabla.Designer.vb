@@ -31,7 +31,7 @@ Partial Class Tabla
     Me.contextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
     Me.agregarColumnaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
     Me.agregarFilaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-    Me.qqToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator
+    Me.toolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
     Me.borrarColumnaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
     Me.borrarFilaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
     Me.toolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator
@@ -96,7 +96,7 @@ Partial Class Tabla
     '
     'contextMenuStrip1
     '
-    Me.contextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.agregarColumnaToolStripMenuItem, Me.agregarFilaToolStripMenuItem, Me.qqToolStripMenuItem, Me.borrarColumnaToolStripMenuItem, Me.borrarFilaToolStripMenuItem, Me.toolStripSeparator7, Me.formatoColumnaToolStripMenuItem, Me.transformaAGradoMinutoSegundoToolStripMenuItem})
+    Me.contextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.agregarColumnaToolStripMenuItem, Me.agregarFilaToolStripMenuItem, Me.toolStripSeparator1, Me.borrarColumnaToolStripMenuItem, Me.borrarFilaToolStripMenuItem, Me.toolStripSeparator7, Me.formatoColumnaToolStripMenuItem, Me.transformaAGradoMinutoSegundoToolStripMenuItem})
     Me.contextMenuStrip1.Name = "contextMenuStrip1"
     Me.contextMenuStrip1.Size = New System.Drawing.Size(198, 170)
     AddHandler Me.contextMenuStrip1.Opening, AddressOf Me.ABRIR_MENU_CONTEXTUAL
@@ -117,10 +117,10 @@ Partial Class Tabla
     Me.agregarFilaToolStripMenuItem.Text = "Agregar Fila"
     AddHandler Me.agregarFilaToolStripMenuItem.Click, AddressOf Me.AgregarFilaToolStripMenuItemClick
     '
-    'qqToolStripMenuItem
+    'toolStripSeparator1
     '
-    Me.qqToolStripMenuItem.Name = "qqToolStripMenuItem"
-    Me.qqToolStripMenuItem.Size = New System.Drawing.Size(194, 6)
+    Me.toolStripSeparator1.Name = "toolStripSeparator1"
+    Me.toolStripSeparator1.Size = New System.Drawing.Size(194, 6)
     '
     'borrarColumnaToolStripMenuItem
     '
@@ -240,7 +240,7 @@ Partial Class Tabla
   Private toolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
   Private borrarFilaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
   Private borrarColumnaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-  Private qqToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
+  Private toolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
   Private agregarFilaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
   Private agregarColumnaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
   Private contextMenuStrip1 As System.Windows.Forms.ContextMenuStrip

@@ -82,9 +82,9 @@ Public Partial Class Tabla
   ' SE COMPRUEBA LA SINTAXIS
   Public Sub VALIDA_DATOS(sender As Object, e As KeyPressEventArgs)
     If (DGV_MAIN.Item(DGV_MAIN.CurrentCell.ColumnIndex, DGV_MAIN.CurrentCell.RowIndex).Style.BackColor = VariablesGlobales.ColorColumnaGradoMinutoSegundo) Then
-      ' Only digits, '.', '-' and backspace (Chr(8)) pass in marked columns. Handled = True drops
+      ' Only digits, '.', '-' and backspace pass in marked columns. Handled = True drops
       ' every other keystroke.
-      If InStr(1, "0123456789.-" & Chr(8), e.KeyChar) = 0 Then
+      If InStr(1, "0123456789.-" & ControlChars.Back, e.KeyChar) = 0 Then
         e.Handled = True ' no pasará la validación
       End If
     End If
@@ -95,7 +95,7 @@ Public Partial Class Tabla
     Dim int_columna As Int32
     Dim int_fila As Int32
     Dim STR_var As String
-    If (Strings.Asc(e.KeyChar) = 13) Then
+    If (e.KeyChar = ControlChars.Cr) Then
       'COMPROBAR SI EL CAMPO TIENE EL FORMATO DE DIRECCION
       If (Strings.Left(Me.toolStripTextBox1.Text, 1) = "F") And Not (InStr(Me.toolStripTextBox1.Text, ":C") = 0) Then
 
@@ -138,7 +138,7 @@ Public Partial Class Tabla
     Dim esNumero As Boolean
     Dim CeldaActual As String
 
-    If (Strings.Asc(e.KeyChar) = 13) Then
+    If (e.KeyChar = ControlChars.Cr) Then
       'DETERMINA EL ESTADO DE LA CELDA, SI LA DIRECCION TIENE SU FORMATO; EL VALOR VA A LA CELDA ACTUAL
       If (Strings.Left(Me.toolStripTextBox1.Text, 1) = "F") And Not (InStr(Me.toolStripTextBox1.Text, ":C") = 0) Then
         STR_var = Strings.Right(Me.toolStripTextBox1.Text, Me.toolStripTextBox1.Text.Length - 1)

@@ -1,8 +1,5 @@
 Public Module VariablesGlobales
-    ''' <summary>
-    ''' Parses to the same Double value as Math.PI.
-    ''' </summary>
-    Public PI As Double = 3.141592653589793
+    Public PI As Double = Math.PI
     ''' <summary>
     ''' Single shared instances, created together the first time any member of this module is used.
     ''' </summary>
