@@ -14,9 +14,9 @@ Public Partial Class MainForm
 	''' to the other one runs on the same click.
 	''' </summary>
 	Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
-		Dim a As ConfiguracionElipsoide_Datum = New ConfiguracionElipsoide_Datum
+		Dim ConfElipsoideDatum As ConfiguracionElipsoide_Datum = New ConfiguracionElipsoide_Datum
 		Try
-			If Not a.IsDisposed Then a.ShowDialog()
+			If Not ConfElipsoideDatum.IsDisposed Then ConfElipsoideDatum.ShowDialog()
 		Catch
 		End Try
 	End Sub
@@ -33,9 +33,9 @@ Public Partial Class MainForm
 	End Sub
 	
 	Public Sub ElipsoideDatumsZonaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim a As ConfiguracionElipsoide_Datum = New ConfiguracionElipsoide_Datum
+		Dim ConfElipsoideDatum As ConfiguracionElipsoide_Datum = New ConfiguracionElipsoide_Datum
 		Try
-		    If Not a.IsDisposed Then a.ShowDialog()
+		    If Not ConfElipsoideDatum.IsDisposed Then ConfElipsoideDatum.ShowDialog()
 		Catch
 		End Try
 	End Sub
@@ -220,17 +220,17 @@ Public Partial Class MainForm
 	End Sub
 	
 	Public Sub CerrarVentanasToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim Form2 As Form
-		For Each Form2 In Me.MdiChildren
-			Form2.Close()
-		Next Form2
-		Dim Form1 As Form
+		Dim MiForm As Form
+		For Each MiForm In Me.MdiChildren
+			MiForm.Close()
+		Next MiForm
+		Dim Form_Main As Form
 		' The cast below requires the first open form to be a MainForm.
-		Form1 = Application.OpenForms.Item(0)
+		Form_Main = Application.OpenForms.Item(0)
 		' The count is reset only after every child has been closed, and then the buttons are
 		' refreshed from it.
 		NumFormTabla = 0 
-		Acciones.HabilitaInhabilitaBotones(CType( Form1, MainForm))
+		Acciones.HabilitaInhabilitaBotones(CType( Form_Main, MainForm))
 	End Sub
 	
 	Public Sub EdiciónColumnaToolStripMenuItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)

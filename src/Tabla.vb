@@ -31,8 +31,6 @@ Public Partial Class Tabla
 
 
   Public Sub ClickMouse_DGV_MAIN(sender As Object, e As DataGridViewCellMouseEventArgs)
-    Dim c_columna As Int32
-    c_columna = Me.DGV_MAIN.CurrentCell.ColumnIndex
     Me.toolStripStatusLabel3.Text = "Filas Seleccionadas: " & Me.DGV_MAIN.SelectedRows.Count
     ' This address format must stay in step with the parser in MOVER_CELDA_SELECCION.
     Me.toolStripTextBox1.Text = "F" & Me.DGV_MAIN.CurrentCell.RowIndex + 1 & ":C" & Me.DGV_MAIN.CurrentCell.ColumnIndex + 1
@@ -132,19 +130,10 @@ Public Partial Class Tabla
 
   Public Sub MODIFICAR_VALOR_DGV(sender As Object, e As KeyPressEventArgs)
     ' SI SE PULSA ENTER
-    Dim int_columna As Int32
-    Dim int_fila As Int32
-    Dim STR_var As String
     Dim esNumero As Boolean
     Dim CeldaActual As String
 
     If (e.KeyChar = ControlChars.Cr) Then
-      'DETERMINA EL ESTADO DE LA CELDA, SI LA DIRECCION TIENE SU FORMATO; EL VALOR VA A LA CELDA ACTUAL
-      If (Strings.Left(Me.toolStripTextBox1.Text, 1) = "F") And Not (InStr(Me.toolStripTextBox1.Text, ":C") = 0) Then
-        STR_var = Strings.Right(Me.toolStripTextBox1.Text, Me.toolStripTextBox1.Text.Length - 1)
-        Integer.TryParse(Strings.Left(STR_var, InStr(STR_var, ":") - 1), int_fila)
-        Integer.TryParse(Strings.Right(STR_var, STR_var.Length - InStr(STR_var, ":C") - 1), int_columna)
-      End If
 
       ' VERIFICACION DE ESTADO DE DATO, FORMATO CORRESPONDIENTE AL DEL CAMPO
       If CalculosGeograficos.EsFormatoGMS(Me.toolStripTextBox2.Text) Then
