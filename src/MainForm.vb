@@ -26,8 +26,6 @@ Public Partial Class MainForm
 		Dim MiForm As New Tabla
 		MiForm.MdiParent = Me
 		BotonAbrirCSV(MiForm)
-		' La tabla que no se mostró (cancelada, ya abierta o fallida) no se queda oculta en la ventana
-		If Not MiForm.Visible Then MiForm.Dispose()
 		' Runs even when nothing was opened, because BotonAbrirCSV catches every error.
 		Acciones.HabilitaInhabilitaBotones(Me)
 	End Sub
@@ -44,7 +42,6 @@ Public Partial Class MainForm
 		Dim MiForm As New Tabla
 		MiForm.MdiParent = Me
 		BotonAbrirCSV(MiForm)
-		If Not MiForm.Visible Then MiForm.Dispose()
 		Acciones.HabilitaInhabilitaBotones(Me)
 	End Sub
 	
@@ -185,6 +182,8 @@ Public Partial Class MainForm
 		Catch
 			MsgBox("No se pudo abrir el archivo",,"Hoja de Cálculo Geográfica")
 		End Try
+		' La tabla que no se mostró (cancelada, ya abierta o fallida) no se queda oculta en la ventana
+		If Not MiForm.Visible Then MiForm.Dispose()
 	End Sub
 	
 	Public Sub BotonGuardarCSV()

@@ -134,7 +134,6 @@ Public Partial Class Tabla
     Dim CeldaActual As String
 
     If (e.KeyChar = ControlChars.Cr) Then
-
       ' VERIFICACION DE ESTADO DE DATO, FORMATO CORRESPONDIENTE AL DEL CAMPO
       If CalculosGeograficos.EsFormatoGMS(Me.toolStripTextBox2.Text) Then
         ' CONVERTIR EL FORMATO GMS EN NO FORMATO (ENTERO)
